@@ -84,8 +84,9 @@ Public Class frmMain
                         exceptionOccured = False
                     End Try
                     ' The year, month and day are drawn separately, so in the boundary years a
-                    ' date can still fall outside the range and must be redrawn.
-                    If dt2 < dtOd.Value Or dt2 > dtDo.Value Then
+                    ' date can still fall outside the range and must be redrawn. The pickers carry
+                    ' a time of day, so only their dates are compared and both days are included.
+                    If dt2 < dtOd.Value.Date Or dt2 > dtDo.Value.Date Then
                         exceptionOccured = False
                     End If
                 Loop Until exceptionOccured = True
