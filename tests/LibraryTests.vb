@@ -7,6 +7,7 @@ Public Class LibraryTests
     Public Sub FormatDateGivesIsoDateAndWrapsUnreadableText()
         Assert.Equal("2024-03-05", Dates.FormatDate("2024-03-05 14:30"))
         Assert.Equal("1999-12-31", Dates.FormatDate(New Date(1999, 12, 31, 23, 59, 0)))
+        Assert.Equal("1999-12-31 23:59:00", New Date(1999, 12, 31, 23, 59, 0).ToString(Dates.DateAndTimeFormatter))
         Dim ex = Assert.Throws(Of DataValidationException)(Function() Dates.FormatDate("not a date"))
         Assert.Equal("not a date", ex.DataToValidate)
         Assert.NotNull(ex.InnerException)

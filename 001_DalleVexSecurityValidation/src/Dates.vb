@@ -4,7 +4,7 @@
 
 Public Class Dates
        Public Const ISO8601DateFormatter As String = "yyyy-MM-dd"
-       Public Const DateAndTimeFormatter As String = "yyyy-MM-dd hh:mm:ss"
+       Public Const DateAndTimeFormatter As String = "yyyy-MM-dd HH:mm:ss"
 
 	''' <summary>
 	''' Private so the class cannot be created and exposes only shared members.
