@@ -45,7 +45,7 @@ Public Class frmMain
             If Me.rdoDzien.Checked Then
                 dt2 = dtDate.Value
             ElseIf Me.rdoDowoly.Checked Then
-                Dim exceptionOccured As Boolean = False
+                Dim dateIsValid As Boolean = False
                 Do
                     ' The upper bound of Next is exclusive, so birth years run from the current
                     ' year minus 75 to the current year minus 16.
@@ -57,11 +57,11 @@ Public Class frmMain
                         ' in a 30-day month throws, so the loop draws again. The flag is True only
                         ' when the conversion succeeded.
                         dt2 = year & "-" & month & "-" & day
-                        exceptionOccured = True
+                        dateIsValid = True
                     Catch ex As Exception
-                        exceptionOccured = False
+                        dateIsValid = False
                     End Try
-                Loop Until exceptionOccured = True
+                Loop Until dateIsValid = True
             ElseIf Me.rdoOkres.Checked Then
                 If dtDo.Value < dtOd.Value Then
                     MessageBox.Show("Wybrana data końcowa jest mniejsza od daty początkowej", Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -70,7 +70,7 @@ Public Class frmMain
                     LockControls()
                     Return
                 End If
-                Dim exceptionOccured As Boolean = False
+                Dim dateIsValid As Boolean = False
                 Do
                     ' Adding 1 keeps the end date's year in the draw, because the upper bound of
                     ' Next is exclusive.
@@ -79,17 +79,17 @@ Public Class frmMain
                     day = rnd.Next(1, 32)
                     Try
                         dt2 = year & "-" & month & "-" & day
-                        exceptionOccured = True
+                        dateIsValid = True
                     Catch ex As Exception
-                        exceptionOccured = False
+                        dateIsValid = False
                     End Try
                     ' The year, month and day are drawn separately, so in the boundary years a
                     ' date can still fall outside the range and must be redrawn. The pickers carry
                     ' a time of day, so only their dates are compared and both days are included.
                     If dt2 < dtOd.Value.Date Or dt2 > dtDo.Value.Date Then
-                        exceptionOccured = False
+                        dateIsValid = False
                     End If
-                Loop Until exceptionOccured = True
+                Loop Until dateIsValid = True
             End If
             ' The year is read again from the date because the single-day mode never sets it.
             year = dt2.Year
