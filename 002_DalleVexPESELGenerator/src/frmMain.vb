@@ -30,7 +30,7 @@ Public Class frmMain
         lstPESEL.Items.Clear()
         stbMain.Text = "Generowanie numerów PESEL..."
         Dim rnd As New System.Random
-        Dim dt2 As DateTime
+        Dim birthDate As DateTime
         Dim yearPart As String = "00"
         Dim day As String = "00"
         Dim month As String = "00"
@@ -43,7 +43,7 @@ Public Class frmMain
             year = 1900
             day = "00"
             If Me.rdoDzien.Checked Then
-                dt2 = dtDate.Value
+                birthDate = dtDate.Value
             ElseIf Me.rdoDowoly.Checked Then
                 Dim dateIsValid As Boolean = False
                 Do
@@ -56,7 +56,7 @@ Public Class frmMain
                         ' The string is converted to a date here, and an impossible day such as 31
                         ' in a 30-day month throws, so the loop draws again. The flag is True only
                         ' when the conversion succeeded.
-                        dt2 = year & "-" & month & "-" & day
+                        birthDate = year & "-" & month & "-" & day
                         dateIsValid = True
                     Catch ex As Exception
                         dateIsValid = False
@@ -78,7 +78,7 @@ Public Class frmMain
                     month = rnd.Next(1, 13)
                     day = rnd.Next(1, 32)
                     Try
-                        dt2 = year & "-" & month & "-" & day
+                        birthDate = year & "-" & month & "-" & day
                         dateIsValid = True
                     Catch ex As Exception
                         dateIsValid = False
@@ -86,26 +86,26 @@ Public Class frmMain
                     ' The year, month and day are drawn separately, so in the boundary years a
                     ' date can still fall outside the range and must be redrawn. The pickers carry
                     ' a time of day, so only their dates are compared and both days are included.
-                    If dt2 < dtOd.Value.Date Or dt2 > dtDo.Value.Date Then
+                    If birthDate < dtOd.Value.Date Or birthDate > dtDo.Value.Date Then
                         dateIsValid = False
                     End If
                 Loop Until dateIsValid = True
             End If
             ' The year is read again from the date because the single-day mode never sets it.
-            year = dt2.Year
-            yearPart = dt2.ToString("yy")
-            month = dt2.ToString("MM")
-            day = dt2.ToString("dd")
+            year = birthDate.Year
+            yearPart = birthDate.ToString("yy")
+            month = birthDate.ToString("MM")
+            day = birthDate.ToString("dd")
             ' The century is stored in the month field. For example, March 2005 gives month "23"
             ' and March 1850 gives "83", while the 1900s keep the plain month.
             If year >= 1800 And year <= 1899 Then
-                month = dt2.Month + 80
+                month = birthDate.Month + 80
             ElseIf year >= 2000 And year <= 2099 Then
-                month = dt2.Month + 20
+                month = birthDate.Month + 20
             ElseIf year >= 2100 And year <= 2199 Then
-                month = dt2.Month + 40
+                month = birthDate.Month + 40
             ElseIf year >= 2200 And year <= 2299 Then
-                month = dt2.Month() + 60
+                month = birthDate.Month() + 60
             End If
             peselString = yearPart + month + day
             ' Six date digits are followed by five random digits from 1 to 9.
